@@ -25,15 +25,13 @@ Module DjScript
     Sub DJline()
         If CurrentLine = 0 Then CurrentLine = 1
         If CurrentLine = DJsrc.Count + 1 Then CurrentLine = 1
-        DJparse(DJsrc(CurrentLine).ToString)
+        DJparse(DJsrc(CurrentLine - 1).ToString)
         CurrentLine += 1
     End Sub
 
     Sub DJparse(t As String)
         If InStr(t, "=") > 0 Then
-            ' Splits at every "=" but only the first two parts are used, so "msgbox=a=b" shows
-            ' just "a".
-            Dim spt() As String = t.Split("="c)
+            Dim spt() As String = t.Split(New Char() {"="c}, 2)
             ExecuteCommand(spt(0), spt(1))
         Else
             ExecuteCommand(t)
