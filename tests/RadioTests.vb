@@ -157,6 +157,37 @@ Public Class RadioTests
     End Sub
 
     <Fact>
+    Sub DJ_DjTxtRunsLineByLineOnceItsWaitIsOver()
+        Dim f As Form1 = Main()
+        IO.File.WriteAllText(IO.Path.Combine(APPPATH, "dj.txt"), "wait=100" & vbLf & "wait=x" & vbLf & "wait=200")
+        SaveSettings("dj", 1)
+        LoadDJ()
+        SaveSettings("dj", 0)
+        Assert.InRange((WarteBisZeit - Now).TotalSeconds, 99, 100)
+        Assert.True(f.djTimer.Enabled)
+        Raise(f, "djTimer_Tick")
+        Assert.InRange((WarteBisZeit - Now).TotalSeconds, 99, 100)
+        WarteBisZeit = Now
+        Raise(f, "djTimer_Tick")
+        Raise(f, "djTimer_Tick")
+        Assert.InRange((WarteBisZeit - Now).TotalSeconds, 199, 200)
+        Assert.True(f.djTimer.Enabled)
+        f.djTimer.Stop()
+    End Sub
+
+    <Fact>
+    Sub DJ_LinesRunInOrder_FromTheFirst_AndRoundAgain()
+        Main()
+        DJsource = "wait=10" & vbLf & "wait=20" & vbLf & "wait=30"
+        LoadDJsource()
+        For Each seconds As Integer In {10, 20, 30, 10}
+            DJline()
+            Assert.InRange((WarteBisZeit - Now).TotalSeconds, seconds - 1, seconds)
+        Next
+        Global.ExploRadio.My.MyProject.Forms.Form1.djTimer.Stop()
+    End Sub
+
+    <Fact>
     Sub Exit_EndsTheProgram()
         Dim f As Form1 = Main()
         f.mnuExit.PerformClick()
