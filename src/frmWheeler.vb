@@ -26,6 +26,10 @@ Public Class frmWheeler
 
         ' Blanks the designer text "Ad" until the first timer tick fills it.
         Me.AdLink.Text = ""
+        ' AdLink lies under lblRadio and lblTimer: in front of lblRadio and behind lblTimer, it shows
+        ' between them.
+        Me.AdLink.BringToFront()
+        Me.lblTimer.BringToFront()
 
         ReloadColors()
 
@@ -264,7 +268,12 @@ Public Class frmWheeler
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles AdLink.LinkClicked
-        System.Diagnostics.Process.Start(WERBELINK)
+        Try
+            System.Diagnostics.Process.Start(WERBELINK)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono on Linux finds no program for an address: xdg-open opens it in the browser.
+            System.Diagnostics.Process.Start("xdg-open", WERBELINK)
+        End Try
         Me.Close()
     End Sub
 

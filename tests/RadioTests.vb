@@ -188,6 +188,29 @@ Public Class RadioTests
     End Sub
 
     <Fact>
+    Sub Update_FillsTheAdAndTodaysListeners()
+        Dim f As Form1 = Main()
+        WERBETEXT = ""
+        f.CheckUpdate()
+        Assert.Equal("http://www.example.com/", WERBELINK)
+        Assert.Equal("1234", TodayListeners)
+        Raise(Strip(), "TitleTimer_Tick")
+        Assert.Equal("Stand-in ad: click here", Strip().AdLink.Text)
+        GOD = True
+        Raise(Strip(), "TitleTimer_Tick")
+        GOD = False
+        Assert.Equal("Today: 1234", Strip().AdLink.Text)
+    End Sub
+
+    <Fact>
+    Sub Update_OnlyAVersionAboveTheProgramsOwnIsNewer()
+        Dim f As Form1 = Main()
+        Assert.True(f.IsNewer("1.0.0.1"))
+        Assert.False(f.IsNewer("1.0.0.0"))
+        Assert.False(f.IsNewer("0.9"))
+    End Sub
+
+    <Fact>
     Sub Exit_EndsTheProgram()
         Dim f As Form1 = Main()
         f.mnuExit.PerformClick()
