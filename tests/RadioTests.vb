@@ -5,6 +5,7 @@ Public Class RadioTests
 
     <Fact>
     Sub Start_ListsTheTopStationsInBothLists()
+        Main().Close()
         Dim f As Form1 = Main()
         Assert.Equal(12, f.LV.Items.Count)
         Assert.Equal("Pop Hits 24", f.LV.Items(0).Text)
