@@ -112,8 +112,9 @@ Public Class Form1
             AppData.WERBETEXT = l(1).Trim()
             AppData.WERBELINK = l(2).Trim()
             AppData.TodayListeners = l(3).Trim()
-            If IsNewer(l(0).Trim()) Then
-                MsgBox(lng.lng_update_available & l(0).Trim())
+            Dim newest As String = l(0).Trim()
+            If IsNewer(newest) Then
+                MsgBox(lng.lng_update_available & newest)
             ElseIf AppData.ShowMeUpdate Then
                 MsgBox(lng.lng_no_update)
                 AppData.ShowMeUpdate = False
@@ -153,7 +154,7 @@ Public Class Form1
     Private Sub LV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LV.Click
         If LV.SelectedItems.Count > 0 Then
             SELITEM = LV.SelectedItems(0).Index
-            StartStation(LV.SelectedItems(0).Tag)
+            PlaySelItem()
         End If
     End Sub
 
