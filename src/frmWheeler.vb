@@ -287,10 +287,10 @@ Public Class frmWheeler
         If wirdAngezeigt Then
             OPA = OPA + 10
             Me.Opacity = OPA / 100
-            ' Fade-in steps 10 per tick and stops once OPA lands strictly between iTrans-15 and
-            ' iTrans-5, then snaps to iTrans. With iTrans 80, OPA 70 falls in 65..75, so opacity
-            ' ends at 0.80.
-            If OPA < (iTrans - 5) And OPA > (iTrans - 15) Then
+            ' Fade-in steps 10 per tick and stops once OPA lands above iTrans-15 and at most
+            ' iTrans-5, then snaps to iTrans. With iTrans 80, OPA 70 falls in 66..75, so opacity
+            ' ends at 0.80; with 75, OPA 70 falls in 61..70.
+            If OPA <= (iTrans - 5) And OPA > (iTrans - 15) Then
                 Me.Opacity = iTrans / 100
                 oPenTimer.Enabled = False
             End If

@@ -153,6 +153,13 @@ Public Class RadioTests
         Assert.Equal(60, iTrans)
         Assert.Equal(Color.Navy.ToArgb(), MeineFarbe.ToArgb())
         Assert.Equal("Beenden", f.mnuExit.Text)
+        iTrans = 75
+        Strip().oPenTimer.Enabled = True
+        For i As Integer = 1 To 12
+            If Strip().oPenTimer.Enabled Then Raise(Strip(), "oPenTimer_Tick")
+        Next
+        Assert.False(Strip().oPenTimer.Enabled)
+        Assert.Equal(0.75, Strip().Opacity, 2)
         SaveSettings("language", "en")
         SaveSettings("trans", 80)
     End Sub
