@@ -154,12 +154,13 @@ Public Class RadioTests
         Assert.Equal(Color.Navy.ToArgb(), MeineFarbe.ToArgb())
         Assert.Equal("Beenden", f.mnuExit.Text)
         iTrans = 75
-        Strip().oPenTimer.Enabled = True
+        Dim w As frmWheeler = Strip()
+        w.oPenTimer.Enabled = True
         For i As Integer = 1 To 12
-            If Strip().oPenTimer.Enabled Then Raise(Strip(), "oPenTimer_Tick")
+            If w.oPenTimer.Enabled Then Raise(w, "oPenTimer_Tick")
         Next
-        Assert.False(Strip().oPenTimer.Enabled)
-        Assert.Equal(0.75, Strip().Opacity, 2)
+        Assert.False(w.oPenTimer.Enabled)
+        Assert.Equal(0.75, w.Opacity, 2)
         SaveSettings("language", "en")
         SaveSettings("trans", 80)
     End Sub
