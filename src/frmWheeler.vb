@@ -37,9 +37,9 @@ Public Class frmWheeler
         Me.Top = 0
         UpdateTitle()
         Me.tGenre.Text = Form1.txtSearch.Text
-        DrwaLV()
+        DrawLV()
         Form1.Shoutcast2List2()
-        ' Collapses the form to the header strip above the list. ShowHodeLV later toggles between
+        ' Collapses the form to the header strip above the list. ShowHideLV later toggles between
         ' 70 and the full 314.
         Me.Height = CInt(Me.LV.Top)
         Me.LV.Width = Me.Width
@@ -50,7 +50,7 @@ Public Class frmWheeler
     Sub Translator()
 
     End Sub
-    Sub DrwaLV()
+    Sub DrawLV()
         ' Clear removes columns as well as items, so this can rerun without duplicating columns.
         LV.Clear()
         With Me.LV
@@ -138,7 +138,7 @@ Public Class frmWheeler
     End Sub
 
     Private Sub lblTitle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblTitle.Click
-        ShowHodeLV()
+        ShowHideLV()
 
     End Sub
 
@@ -210,7 +210,7 @@ Public Class frmWheeler
     Private Sub LV_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LV.SelectedIndexChanged
     End Sub
 
-    Sub ShowHodeLV()
+    Sub ShowHideLV()
         If Me.LV.Visible Then
             Me.Height = 70
             Me.LV.Visible = False

@@ -55,7 +55,7 @@ Public Class RadioTests
     Sub Play_AClickOnTheStripsList_PlaysAndShowsTitleAndTime()
         Main()
         Search("")
-        If Not Strip().LV.Visible Then Strip().ShowHodeLV()
+        If Not Strip().LV.Visible Then Strip().ShowHideLV()
         Strip().LV.Items(2).Selected = True
         Raise(Strip(), "LV_Click")
         Assert.Equal(2, SELITEM)
