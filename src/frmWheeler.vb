@@ -267,7 +267,7 @@ Public Class frmWheeler
         Form1.wmp.settings.volume = newVol
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles AdLink.LinkClicked
+    Private Sub AdLink_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles AdLink.LinkClicked
         Try
             System.Diagnostics.Process.Start(WERBELINK)
         Catch ex As System.ComponentModel.Win32Exception
