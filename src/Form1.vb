@@ -144,7 +144,7 @@ Public Class Form1
     End Sub
 
     Private Sub txtSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearch.KeyDown
-        If e.KeyValue = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If txtSearch.Text.Length < 3 And txtSearch.Text.Length > 0 Then Exit Sub
             SearchStation(True)
             e.SuppressKeyPress = True

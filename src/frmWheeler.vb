@@ -157,9 +157,8 @@ Public Class frmWheeler
     Private Sub tGenre_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tGenre.KeyDown
 
 
-        ' 13 is Enter. One or two characters are ignored, while empty text is allowed and shows
-        ' "My Radio".
-        If e.KeyValue = 13 Then
+        ' One or two characters are ignored, while empty text is allowed and shows "My Radio".
+        If e.KeyCode = Keys.Enter Then
             If tGenre.Text.Length < 3 And tGenre.Text.Length > 0 Then
                 Exit Sub
             End If
