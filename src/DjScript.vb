@@ -15,8 +15,7 @@ Module DjScript
     Sub LoadDJsource()
         CurrentLine = 0
         DJsrc.Clear()
-        Dim s As String = DJsource
-        Dim a() As String = s.Split(vbLf)
+        Dim a() As String = DJsource.Split(vbLf)
         For Each l As String In a
             DJsrc.Add(Trim(l))
         Next

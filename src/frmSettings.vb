@@ -53,9 +53,8 @@ Public Class frmSettings
 
         Dim setlng As String = "English"
 
-        Dim f As String = ("en")
         ' Any code other than de or pl leaves English selected.
-        f = AppData.LoadSettings("language", lng.SPRACHE)
+        Dim f As String = AppData.LoadSettings("language", lng.SPRACHE)
         If f = "de" Then
             setlng = "German"
         End If
