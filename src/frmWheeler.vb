@@ -41,7 +41,7 @@ Public Class frmWheeler
         Form1.Shoutcast2List2()
         ' Collapses the form to the header strip above the list. ShowHideLV later toggles between
         ' 70 and the full 314.
-        Me.Height = CInt(Me.LV.Top)
+        Me.Height = Me.LV.Top
         Me.LV.Width = Me.Width
         UpdateRadioname()
         Translator()
@@ -78,11 +78,11 @@ Public Class frmWheeler
         UpdateTitle()
 
         If Not DontClose Then
-            Dim xVal As System.Drawing.Point = System.Windows.Forms.Cursor.Position
+            Dim cursorPos As System.Drawing.Point = System.Windows.Forms.Cursor.Position
 
             ' The cursor is in screen coordinates but is compared with the form size. This only
             ' works because Load places the form at 0,0.
-            If ((xVal.Y > Me.Height) Or (System.Windows.Forms.Cursor.Position.X > Me.Width)) And BleibOben = False Then
+            If ((cursorPos.Y > Me.Height) Or (cursorPos.X > Me.Width)) And BleibOben = False Then
                 Form1.WheelerClose()
             End If
         End If
